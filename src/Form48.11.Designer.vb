@@ -1,0 +1,71 @@
+Partial Class Form48
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RDsgnLockBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NDsgnLockBox As System.Windows.Forms.CheckBox
+    Friend WithEvents LKWINDsgnLockBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BDsgnLockBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FILTDsgnLockBox As System.Windows.Forms.CheckBox
+    Friend WithEvents INTNDsgnLockBox As System.Windows.Forms.CheckBox
+
+    Friend WithEvents AutoCALToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ValBox As System.Windows.Forms.TextBox
+    Friend WithEvents h01Box As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+
+    Friend WithEvents PartBox As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B1 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B3 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B2 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B0 As System.Windows.Forms.TextBox
+    Friend WithEvents BB077 As System.Windows.Forms.TextBox
+    Friend WithEvents BB076 As System.Windows.Forms.TextBox
+    Friend WithEvents BB075 As System.Windows.Forms.TextBox
+    Friend WithEvents BB074 As System.Windows.Forms.TextBox
+    Friend WithEvents BB073 As System.Windows.Forms.TextBox
+    Friend WithEvents BB072 As System.Windows.Forms.TextBox
+    Friend WithEvents BB071 As System.Windows.Forms.TextBox
+    Friend WithEvents BB067 As System.Windows.Forms.TextBox
+    Friend WithEvents BB066 As System.Windows.Forms.TextBox
+    Friend WithEvents BB065 As System.Windows.Forms.TextBox
+    Friend WithEvents BB064 As System.Windows.Forms.TextBox
+    Friend WithEvents BB063 As System.Windows.Forms.TextBox
+    Friend WithEvents BB062 As System.Windows.Forms.TextBox
+    Friend WithEvents BB061 As System.Windows.Forms.TextBox
+    Friend WithEvents BB060 As System.Windows.Forms.TextBox
+    Friend WithEvents BB057 As System.Windows.Forms.TextBox
+    Friend WithEvents BB056 As System.Windows.Forms.TextBox
+    Friend WithEvents BB055 As System.Windows.Forms.TextBox
+    Friend WithEvents BB054 As System.Windows.Forms.TextBox
+    Friend WithEvents BB053 As System.Windows.Forms.TextBox
+    Friend WithEvents BB052 As System.Windows.Forms.TextBox
+    Friend WithEvents BB051 As System.Windows.Forms.TextBox
+    Friend WithEvents BB040 As System.Windows.Forms.TextBox
+    Friend WithEvents BB041 As System.Windows.Forms.TextBox
+    Friend WithEvents BB042 As System.Windows.Forms.TextBox
+    Friend WithEvents BB043 As System.Windows.Forms.TextBox
+    Friend WithEvents BB044 As System.Windows.Forms.TextBox
+    Friend WithEvents BB045 As System.Windows.Forms.TextBox
+    Friend WithEvents BB046 As System.Windows.Forms.TextBox
+    Friend WithEvents BB047 As System.Windows.Forms.TextBox
+    Friend WithEvents BB037 As System.Windows.Forms.TextBox
+    Friend WithEvents BB036 As System.Windows.Forms.TextBox
+    Friend WithEvents BB035 As System.Windows.Forms.TextBox
+    Friend WithEvents BB034 As System.Windows.Forms.TextBox
+    Friend WithEvents BB033 As System.Windows.Forms.TextBox
+    Friend WithEvents BB032 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B6 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B7 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B4 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0B5 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A6 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A7 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A4 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A5 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A2 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A3 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A0 As System.Windows.Forms.TextBox
+    Friend WithEvents BB0A1 As System.Windows.Forms.TextBox
+    Friend WithEvents BB096 As System.Windows.Forms.TextBox
+End Class
