@@ -706,7 +706,7 @@ Partial Public Class Form48
             If Not .NUM_Lock Then 'Calculate NUM
                 ' The fractional part of the divide ratio. Example: Frf*O of 1000.5 MHz at Fpfd 50
                 ' MHz gives 20.01; with N = 20, the fraction passed on is 0.01.
-                NUM = .NUMfromFrac(O * CDbl(.FrfMHz) / Rtemp - N)
+                NUM = .CalcNumFromFrac(O * CDbl(.FrfMHz) / Rtemp - N)
             Else
                 NUM = .NUM
             End If

@@ -9,7 +9,7 @@ Partial Public Class Form48
 
     Inherits System.Windows.Forms.Form
 
-    Dim dC As New devConst
+    Friend dC As New devConst
     Friend WithEvents Regs6948 As New DRARETRA
     Dim regBoxes As New List(Of TextBox)
     Dim bitBoxes As New List(Of TextBox)
@@ -20,7 +20,7 @@ Partial Public Class Form48
     ''' <summary>
     ''' The bound is inclusive, so this array holds 7 values, indices 0 to 6.
     ''' </summary>
-    Dim LmOD(6) As Double
+    Friend LmOD(6) As Double
 
 
     Public Sub readLineArgs()
@@ -40,7 +40,7 @@ Partial Public Class Form48
     ''' Instance field initializers, this one and Regs6948 included, run before the body of New.
     ''' Both objects already exist when initialization and detection start.
     ''' </summary>
-    Dim settings As New settings.settingsClass
+    Friend settings As New settings.settingsClass
 
 
 
@@ -78,7 +78,7 @@ Partial Public Class Form48
             ' The chip name is checked only after a register read that returned 0.
             If status = 0 Then
 
-                Msg = .chipName(.addr590)
+                Msg = .EE590(.addr590)
 
                 Dim MsgL As String
                 ' Only the first Len("OBDEREN6947") = 12 characters are compared. Any name

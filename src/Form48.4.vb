@@ -782,7 +782,7 @@ Partial Public Class Form48
             FDAInt = (FDA / Fpfd)
 
             recN = CInt(Math.Floor(FDAInt))
-            recNUM = CInt(settings.getRECNUM(CDbl(FDAInt) - recN))
+            recNUM = CInt(settings.CalcNumFromFrac(CDbl(FDAInt) - recN))
 
             NTextBox.Text = Format(recN, "") 'Update Text Boxes withs settings from Dividers
             NUMTextBox.Text = Format(recNUM, "")

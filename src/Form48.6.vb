@@ -75,7 +75,7 @@ Partial Public Class Form48
             .AutoRead = readPart
             ' The register value indexes LKWINList directly. A value beyond the list bounds throws
             ' IndexOutOfRangeException.
-            LKWINBox.Text = LKWINList(.LKWIN)
+            LKWINBox.Text = dC.LKWINList(.LKWIN)
         End With
     End Sub
 
@@ -94,7 +94,7 @@ Partial Public Class Form48
     Private Sub updateLKCTBox(ByVal readPart As Boolean)
         With Regs6948
             .AutoRead = readPart
-            LKCTBox.Text = LKCTList(.LKCT)
+            LKCTBox.Text = dC.LKCTList(.LKCT)
         End With
     End Sub
 
@@ -395,7 +395,7 @@ Partial Public Class Form48
         ' The last BDList entry is a placeholder shown only when the register holds a value with
         ' no matching text. CByte throws OverflowException if BDList is empty. Example: with 5
         ' entries, index 4 is the placeholder and register values 0 to 3 are valid.
-        Dim DRARETRAInvBDText As Byte = CByte(BDList.Length - 1)
+        Dim DRARETRAInvBDText As Byte = CByte(dC.BDList.Length - 1)
 
         With Regs6948
             .AutoWrite = writePart
@@ -405,7 +405,7 @@ Partial Public Class Form48
                 .BD = 0
             Else
                 .BD = CByte(BDBox.SelectedIndex)
-                If BDBox.Items.Count = BDList.Length Then BDBox.Items.RemoveAt(DRARETRAInvBDText)
+                If BDBox.Items.Count = dC.BDList.Length Then BDBox.Items.RemoveAt(DRARETRAInvBDText)
             End If
             If writePart Then
                 updateCommBox()
@@ -419,7 +419,7 @@ Partial Public Class Form48
     Private Sub updateBDBox(ByVal readPart As Boolean)
 
         Dim BD As Byte
-        Dim DRARETRAInvBDText As Byte = CByte(BDList.Length - 1)
+        Dim DRARETRAInvBDText As Byte = CByte(dC.BDList.Length - 1)
 
         With Regs6948
             .AutoRead = readPart
@@ -428,11 +428,11 @@ Partial Public Class Form48
             ' and selects it. Selecting it raises SelectedIndexChanged, which relies on
             ' SuspendEvents to avoid writing 0 back.
             If BD < DRARETRAInvBDText Then
-                If BDBox.Items.Count = BDList.Length Then BDBox.Items.RemoveAt(DRARETRAInvBDText)
-                BDBox.Text = BDList(BD)
+                If BDBox.Items.Count = dC.BDList.Length Then BDBox.Items.RemoveAt(DRARETRAInvBDText)
+                BDBox.Text = dC.BDList(BD)
                 updateFreqsVal()
             Else
-                If BDBox.Items.Count < BDList.Length Then BDBox.Items.Add(BDList(DRARETRAInvBDText))
+                If BDBox.Items.Count < dC.BDList.Length Then BDBox.Items.Add(dC.BDList(DRARETRAInvBDText))
                 BDBox.SelectedIndex = DRARETRAInvBDText
             End If
         End With
@@ -775,8 +775,8 @@ Partial Public Class Form48
                 ' hold MAXPART + 2 entries, with the last one used for the error text.
                 DRARETRAPart = CShort(CInt(Val(My.Resources.MAXPART)) + 1)
             End If
-            PartBox.Text = PARTID(DRARETRAPart)
-            ToolStripPartLabel.Text = PARTID(DRARETRAPart)
+            PartBox.Text = dC.PARTID(DRARETRAPart)
+            ToolStripPartLabel.Text = dC.PARTID(DRARETRAPart)
         End With
 
     End Sub

@@ -55,7 +55,7 @@ Partial Public Class Form48
             Else
                 valueD = toDec(NUMDsgnBox.Text, False)
                 If CDbl(valueD) < 1 Then
-                    valueU = .NUMt(valueD)
+                    valueU = .CalcNumFromFrac(valueD)
                 Else
                     valueU = CInt(valueD)
                 End If
