@@ -339,6 +339,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Return result
         End Function
 
+        ''' <summary>The code calls PerformLayout after changing the data: paint it anew.</summary>
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Invalidate()
+        End Sub
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Draw(e.Graphics)

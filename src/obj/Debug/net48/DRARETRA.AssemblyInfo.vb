@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("DRARETRA"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+115d18704c6ad30f0a68758dded31c12387c09d7"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+5e43a63c1dcd636360f9e69aa197473b180f53fa"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("DRARETRA"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("DRARETRA"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
