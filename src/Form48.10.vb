@@ -527,7 +527,7 @@ Partial Public Class Form48
 
     Private Function SuggestButton_Click(Optional ByVal sender As System.Object = Nothing,
                                          Optional ByVal e As System.EventArgs = Nothing,
-                                         Optional ByVal doBW As Boolean = True) As Boolean 'Suggest settings and set res boxes
+                                         Optional ByVal doBW As Boolean = True) As Boolean Handles SuggestButton.Click 'Suggest settings and set res boxes
         Dim FMax, FMin, FpfdMHz As Double
         Dim i As Integer
         Dim O As Byte

@@ -467,7 +467,7 @@ Partial Public Class Form48
         End If
 
     End Sub
-    Private Sub LDOENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub LDOENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LDOENBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -484,7 +484,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub LDOVTextBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub LDOVTextBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LDOVTextBox.SelectedIndexChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -504,7 +504,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub RSTFNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub RSTFNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles RSTFNBox.CheckedChanged
         'Write changes
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         ' This handler already returned if SuspendEvents was True, so tempSpi is always False, and
@@ -537,7 +537,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub AUTORSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub AUTORSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles AUTORSTBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -552,7 +552,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub DITHENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub DITHENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles DITHENBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -566,7 +566,7 @@ Partial Public Class Form48
             DITHENBox.Checked = -.DITHEN
         End With
     End Sub
-    Private Sub INTNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub INTNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles INTNBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -584,7 +584,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub BSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub BSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles BSTBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -600,7 +600,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub FILTBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub FILTBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles FILTBox.SelectedIndexChanged
 
         'Written this way to allow adding more bytes later
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
@@ -616,7 +616,7 @@ Partial Public Class Form48
             FILTBox.Text = Format(.FILT, "")
         End With
     End Sub
-    Private Sub CPINVBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPINVBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPINVBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -632,7 +632,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPWIDEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPWIDEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPWIDEBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -649,7 +649,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPRSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPRSTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPRSTBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             ' Unchecking clears the charge pump tooltip for this box.
@@ -668,7 +668,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPUPBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPUPBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPUPBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             If CPUPBox.Checked = False Then ToolTipCPActive.SetToolTip(CPUPBox, "")
@@ -685,7 +685,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPDNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPDNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPDNBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             If CPDNBox.Checked = False Then ToolTipCPActive.SetToolTip(CPDNBox, "")
@@ -702,7 +702,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPBox.SelectedIndexChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -734,7 +734,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPCHIBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPCHIBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPCHIBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart
@@ -750,7 +750,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPCLOBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPCLOBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPCLOBox.CheckedChanged
         If SuspendEvents = True Then Exit Sub 'needs to be first due to the global temp data settings
         With Regs6948
             .AutoWrite = writePart

@@ -11,7 +11,7 @@ Imports DRARETRA.dC
 Partial Public Class Form48
     Inherits System.Windows.Forms.Form
 
-    Private Sub CPMIDBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPMIDBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPMIDBox.CheckedChanged
 
         ' Handlers exit while SuspendEvents is set. This stops programmatic box updates, such as
         ' those in updateAllSysBoxes, from writing values back to the part.
@@ -39,7 +39,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub CPLEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CPLEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CPLEBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -58,7 +58,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub LKWINBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub LKWINBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LKWINBox.SelectedIndexChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -79,7 +79,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub LKCTBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub LKCTBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles LKCTBox.SelectedIndexChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -126,7 +126,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x5Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x5Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x5Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -149,7 +149,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x2Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x2Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x2Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -170,7 +170,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x1Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x1Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x1Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -191,7 +191,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x0Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x0Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x0Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -221,7 +221,7 @@ Partial Public Class Form48
     End Sub
 
 
-    Private Sub PDALLBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDALLBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDALLBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -244,7 +244,7 @@ Partial Public Class Form48
     End Sub
 
 
-    Private Sub PDPLLBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDPLLBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDPLLBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -264,7 +264,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub PDVCOBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDVCOBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDVCOBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -284,7 +284,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub PDOUTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDOUTBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDOUTBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -304,7 +304,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub PDFNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PDFNBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PDFNBox.CheckedChanged
 
         With Regs6948
             If SuspendEvents Then Exit Sub
@@ -324,7 +324,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub PORBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub PORBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles PORBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -347,7 +347,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub OMUTEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub OMUTEBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles OMUTEBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -367,7 +367,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub RFOBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub RFOBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles RFOBox.SelectedIndexChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -388,7 +388,7 @@ Partial Public Class Form48
     End Sub
 
 
-    Private Sub BDBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub BDBox_SelectedIndexChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles BDBox.SelectedIndexChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -439,7 +439,7 @@ Partial Public Class Form48
     End Sub
 
 
-    Private Sub CALBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub CALBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles CALBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -478,7 +478,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub AUTOCALBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub AUTOCALBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles AUTOCALBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -602,7 +602,7 @@ Partial Public Class Form48
 
     End Sub
 
-    Private Sub MABSBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub MABSBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles MABSBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -623,7 +623,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub ALCENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub ALCENBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCENBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -642,7 +642,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub ALCULOKBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub ALCULOKBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCULOKBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -661,7 +661,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub ALCABSBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub ALCABSBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCABSBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -680,7 +680,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub ALCMONBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub ALCMONBox_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles ALCMONBox.CheckedChanged
 
         If SuspendEvents Then Exit Sub
         With Regs6948
@@ -713,7 +713,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x4Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x4Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x4Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 
@@ -734,7 +734,7 @@ Partial Public Class Form48
         End With
     End Sub
 
-    Private Sub x3Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True)
+    Private Sub x3Box_CheckedChanged(Optional ByVal sender As Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal writePart As Boolean = True) Handles x3Box.CheckedChanged
 
         If SuspendEvents Then Exit Sub
 

@@ -150,7 +150,7 @@ Partial Public Class Form48
     Private Sub LoopTabPage_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoopTabPage.Enter
         updateAllLoopBoxes(True)
     End Sub
-    Private Sub RefreshStatButton_Click(Optional ByVal sender As System.Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal readPart As Boolean = True)
+    Private Sub RefreshStatButton_Click(Optional ByVal sender As System.Object = Nothing, Optional ByVal e As System.EventArgs = Nothing, Optional ByVal readPart As Boolean = True) Handles RefreshStatButton.Click
         'read part
         SuspendEvents = True
         If readPart Then
@@ -291,7 +291,7 @@ Partial Public Class Form48
         saveSettingsToFile(SaveFileDialog1, settings, Regs6948)
 
     End Sub
-    Public Sub OpenFileDialog1_FileOk(Optional ByVal sender As System.Object = Nothing, Optional ByVal e As System.ComponentModel.CancelEventArgs = Nothing, Optional ByVal fileNameStr As String = "")
+    Public Sub OpenFileDialog1_FileOk(Optional ByVal sender As System.Object = Nothing, Optional ByVal e As System.ComponentModel.CancelEventArgs = Nothing, Optional ByVal fileNameStr As String = "") Handles OpenFileDialog1.FileOk
         'Load Settings File
         'Added the capability to indicate file location in programatically
         If fileNameStr <> "" Then

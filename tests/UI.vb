@@ -1,0 +1,90 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one UI thread with its own message loop, where the program's form lives.
+''' A timer on that thread answers each modal window the program opens and keeps what it said in
+''' Messages.
+''' </summary>
+Friend NotInheritable Class UI
+
+    Private Shared marshal As Control
+    Private Shared ReadOnly startLock As New Object
+    Friend Shared ReadOnly Messages As New List(Of String)
+
+    Private Shared Sub Start()
+        SyncLock startLock
+            If marshal IsNot Nothing Then Return
+            Dim started As New ManualResetEventSlim(False)
+            Dim made As Control = Nothing
+            Dim t As New Thread(
+                Sub()
+                    made = New Control()
+                    made.CreateControl()
+                    Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                    AddHandler closer.Tick, AddressOf AnswerDialogs
+                    closer.Start()
+                    started.Set()
+                    Application.Run()
+                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            started.Wait()
+            marshal = made
+        End SyncLock
+    End Sub
+
+    ''' <summary>The program's main form, made the way the program makes it, and shown.</summary>
+    Friend Shared ReadOnly Property Main As Form48
+        Get
+            Return Run(Function()
+                           Dim f As Form48 = Global.DRARETRA.My.MyProject.Forms.Form48
+                           If Not f.Visible Then f.Show()
+                           Return f
+                       End Function)
+        End Get
+    End Property
+
+    Friend Shared Sub Run(action As Action)
+        Run(Function()
+                action()
+                Return True
+            End Function)
+    End Sub
+
+    Friend Shared Function Run(Of T)(work As Func(Of T)) As T
+        Start()
+        Dim result As T, failure As Exception = Nothing
+        marshal.Invoke(New MethodInvoker(
+            Sub()
+                Try
+                    result = work()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub))
+        If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
+        Return result
+    End Function
+
+    ''' <summary>Messages shown while work ran.</summary>
+    Friend Shared Function Said(work As Action) As List(Of String)
+        Dim before As Integer = Messages.Count
+        Run(work)
+        Return Messages.Skip(before).ToList()
+    End Function
+
+    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.Modal Then
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+End Class
