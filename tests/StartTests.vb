@@ -1,4 +1,19 @@
-Public Class StartTests
+''' <summary>The jobs of the program, each run from its main window as the program makes it.</summary>
+Public Class JobTests
+
+    ''' <summary>The chip's register r as the board holds it now.</summary>
+    Private Shared Function ChipReg(f As Form48, r As Byte) As Byte
+        f.Regs6948.AutoRead = False
+        Assert.Equal(0, f.Regs6948.readRegs(r, r, False, False))
+        Return f.Regs6948.regs(r)
+    End Function
+
+    ''' <summary>The design of a new start, suggested and copied to the chip.</summary>
+    Private Shared Sub DefaultDesignOnChip(f As Form48)
+        Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
+        UI.Press(f.SuggestButton)
+        f.CopyLoopToSysMenuItem.PerformClick()
+    End Sub
 
     <Fact>
     Public Sub StartFindsTheBoardAndReadsTheRegisters()
@@ -6,10 +21,95 @@ Public Class StartTests
         UI.Run(Sub()
                    Assert.Equal(0L, f.status)
                    Assert.Contains("OBDEREN694x found", f.ToolStripStatusText.Text)
-                   Assert.Equal("DRARETRA-1", f.PartBox.Text)
-                   Assert.Equal("2", f.RTextBox.Text)
+                   Assert.Equal("DRARETRA-1", f.ToolStripPartLabel.Text)
                End Sub)
         Assert.Contains("A DC590 and OBDEREN694x were found!", UI.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub SystemTabControlsWriteTheirFieldsToTheChip()
+        Dim f As Form48 = UI.Main
+        UI.Run(Sub()
+                   UI.Reach(f.PDOUTBox)
+                   f.PDOUTBox.Checked = False
+                   f.PDOUTBox.Checked = True
+                   Assert.Equal(&H10, ChipReg(f, 2) And &H10)
+                   f.PDOUTBox.Checked = False
+                   Assert.Equal(0, ChipReg(f, 2) And &H10)
+                   f.CPBox.SelectedIndex = 3
+                   Assert.Equal(3, ChipReg(f, 12) And 7)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RegisterBoxValueIsWrittenAndReadBack()
+        Dim f As Form48 = UI.Main
+        UI.Run(Sub()
+                   UI.Reach(f.TBR5)
+                   f.HexButton.Checked = True
+                   f.TBR5.Text = "A5"
+                   UI.Press(f.Wr05Button)
+                   f.TBR5.Text = ""
+                   UI.Press(f.Rd05Button)
+                   Assert.Equal("A5", f.TBR5.Text)
+                   Assert.Equal(&HA5, ChipReg(f, 5))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SuggestFindsDividersForTheDefaultDesign()
+        Dim f As Form48 = UI.Main
+        UI.Run(Sub()
+                   Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
+                   f.RDsgnBox.Text = ""
+                   UI.Press(f.SuggestButton)
+                   With f.settings
+                       Dim frf As Double = CDbl(.FrefMHz) / .R * (.N + .NUM / .DEN) / .O
+                       Assert.InRange(frf, CDbl(.FrfMHz - .FstepMHz), CDbl(.FrfMHz + .FstepMHz))
+                       Assert.Equal(.R, CUInt(Val(f.RDsgnBox.Text)))
+                       Assert.Equal(.N, CUInt(Val(f.NDsgnBox.Text)))
+                       Assert.Equal(.NUM, CUInt(Val(f.NUMDsgnBox.Text)))
+                       Assert.Equal(.O, CByte(Val(f.ODsgnBox.Text)))
+                   End With
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SavedSettingsLoadBackAndReachTheChip()
+        Dim f As Form48 = UI.Main
+        Dim file As String = Path.GetTempFileName()
+        UI.Run(Sub()
+                   DefaultDesignOnChip(f)
+                   f.SaveFileDialog1.FileName = file
+                   Global.DRARETRA.settings.saveSettingsToFile(f.SaveFileDialog1, f.settings, f.Regs6948)
+                   Dim savedR As UInteger = f.settings.R
+                   Dim savedReg6 As Byte = f.Regs6948.regs(6)
+                   f.settings.R = savedR + 1UI
+                   f.Regs6948.regs(6) = CByte(savedReg6 Xor &H8)
+                   f.Regs6948.writeRegs(6, 6, False, False)
+                   f.OpenFileDialog1_FileOk(Nothing, Nothing, file)
+                   Assert.Equal(savedR, f.settings.R)
+                   Assert.Equal(savedReg6, ChipReg(f, 6))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TotalNoisePlotFillsTheChartWithinItsAxis()
+        Dim f As Form48 = UI.Main
+        UI.Run(Sub()
+                   Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
+                   f.settings.GraphPoints = 120
+                   Global.DRARETRA.plotting.plotTotalNoise(f.plotChart1, f.settings, f.Regs6948.PART, True)
+                   Dim y = f.plotChart1.ChartAreas(0).AxisY
+                   For n As Integer = 0 To 3
+                       Dim s = f.plotChart1.Series(n)
+                       Assert.Equal(120, s.Points.Count)
+                       For Each p In s.Points
+                           Assert.False(Double.IsNaN(p.YValues(0)) Or Double.IsInfinity(p.YValues(0)))
+                           If n = 0 Then Assert.InRange(p.YValues(0), y.Minimum, y.Maximum)
+                       Next
+                   Next
+               End Sub)
     End Sub
 
 End Class

@@ -70,6 +70,21 @@ Friend NotInheritable Class UI
         Return result
     End Function
 
+    ''' <summary>Brings the tab pages that hold the control to the front, as a user does to reach it.</summary>
+    Friend Shared Sub Reach(c As Control)
+        Dim p As Control = c.Parent
+        Do While p IsNot Nothing
+            If TypeOf p Is TabPage Then DirectCast(p.Parent, TabControl).SelectedTab = DirectCast(p, TabPage)
+            p = p.Parent
+        Loop
+    End Sub
+
+    ''' <summary>Clicks a button the way a user does: on its page.</summary>
+    Friend Shared Sub Press(b As Button)
+        Reach(b)
+        b.PerformClick()
+    End Sub
+
     ''' <summary>Messages shown while work ran.</summary>
     Friend Shared Function Said(work As Action) As List(Of String)
         Dim before As Integer = Messages.Count
@@ -81,7 +96,7 @@ Friend NotInheritable Class UI
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.Modal Then
                 Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Messages.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), f.Text))
+                Messages.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), If(f.Text <> "", f.Text, f.GetType().Name)))
                 f.DialogResult = DialogResult.OK
             End If
         Next
