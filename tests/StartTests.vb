@@ -20,8 +20,9 @@ Public Class JobTests
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
                    Assert.Equal(0L, f.status)
-                   Assert.Contains("OBDEREN694x found", f.ToolStripStatusText.Text)
-                   Assert.Equal("DRARETRA-1", f.ToolStripPartLabel.Text)
+                   Assert.Equal("Initialized.  DC590 found.  OBDEREN694x found.", UI.StartStatus)
+                   f.Regs6948.AutoRead = False
+                   Assert.Equal(CByte(&H11), f.Regs6948.regs(14))
                End Sub)
         Assert.Contains("A DC590 and OBDEREN694x were found!", UI.Messages)
     End Sub
@@ -87,7 +88,8 @@ Public Class JobTests
                    f.settings.R = savedR + 1UI
                    f.Regs6948.regs(6) = CByte(savedReg6 Xor &H8)
                    f.Regs6948.writeRegs(6, 6, False, False)
-                   f.OpenFileDialog1_FileOk(Nothing, Nothing, file)
+                   f.OpenFileDialog1.FileName = file
+                   GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
                    Assert.Equal(savedR, f.settings.R)
                    Assert.Equal(savedReg6, ChipReg(f, 6))
                End Sub)

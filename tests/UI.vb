@@ -13,6 +13,8 @@ Friend NotInheritable Class UI
     Private Shared marshal As Control
     Private Shared ReadOnly startLock As New Object
     Friend Shared ReadOnly Messages As New List(Of String)
+    ''' <summary>The status bar's text once the main form was made.</summary>
+    Friend Shared StartStatus As String
 
     Private Shared Sub Start()
         SyncLock startLock
@@ -34,6 +36,7 @@ Friend NotInheritable Class UI
             t.Start()
             started.Wait()
             marshal = made
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() marshal.Invoke(New MethodInvoker(AddressOf Application.ExitThread))
         End SyncLock
     End Sub
 
@@ -42,6 +45,7 @@ Friend NotInheritable Class UI
         Get
             Return Run(Function()
                            Dim f As Form48 = Global.DRARETRA.My.MyProject.Forms.Form48
+                           If StartStatus Is Nothing Then StartStatus = f.ToolStripStatusText.Text
                            If Not f.Visible Then f.Show()
                            Return f
                        End Function)
