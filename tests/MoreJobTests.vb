@@ -29,8 +29,14 @@ Public Class MoreJobTests
         For Each r As Byte In order.Concat(New Byte() {33, 34})
             chip.regs(r) = 0
         Next
-        Assert.Equal(0, chip.readRegs(12, 2, False, False))
+        Assert.Equal(0, chip.readRegs(0, 2, False, False))
+        Assert.Equal(0, chip.readRegs(12, 14, False, False))
         Assert.Equal(0, chip.readRegs(33, 34, False, False))
+        For i As Integer = 0 To order.Length - 1
+            Assert.Equal(CByte(&H30 + i), chip.regs(order(i)))
+            chip.regs(order(i)) = 0
+        Next
+        Assert.Equal(0, chip.readRegs(12, 2, False, False))
         For i As Integer = 0 To order.Length - 1
             Assert.Equal(CByte(&H30 + i), chip.regs(order(i)))
         Next
@@ -138,6 +144,12 @@ Public Class MoreJobTests
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
                    DefaultDesign(f)
+                   f.Regs6948.AutoWrite = True
+                   f.Regs6948.RD = 9
+                   f.Regs6948.ND = 200
+                   f.Regs6948.NUM = 7
+                   f.Regs6948.OD = 6
+                   f.Regs6948.AutoWrite = False
                    f.CopyLoopToSysMenuItem.PerformClick()
                    f.Regs6948.AutoRead = False
                    f.Regs6948.readRegs(0, 14, False, False)

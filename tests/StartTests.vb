@@ -62,7 +62,11 @@ Public Class JobTests
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
                    Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
-                   f.RDsgnBox.Text = ""
+                   UI.Reach(f.SuggestButton)
+                   f.settings.R = 7
+                   f.settings.N = 300
+                   f.settings.NUM = 5
+                   f.settings.O = 5
                    UI.Press(f.SuggestButton)
                    With f.settings
                        Dim frf As Double = CDbl(.FrefMHz) / .R * (.N + .NUM / .DEN) / .O
