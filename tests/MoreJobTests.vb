@@ -113,6 +113,8 @@ Public Class MoreJobTests
                                Assert.Equal(-100, f.settings.RefNoise.yVals(0)(0))
                            End Sub)
         Assert.Contains("X-value not in increasing order at point 2" & vbCrLf & "Exiting ...", said)
+        File.Delete(good)
+        File.Delete(bad)
     End Sub
 
     <Fact>
@@ -137,6 +139,8 @@ Public Class MoreJobTests
         Dim regLines = File.ReadAllLines(regs)
         Assert.Contains("0x07 " & vbTab & "0x31", regLines)
         Assert.Equal(15, regLines.Count(Function(l) l.StartsWith("0x") And l.Contains(vbTab)))
+        File.Delete(noise)
+        File.Delete(regs)
     End Sub
 
     <Fact>

@@ -97,6 +97,7 @@ Public Class JobTests
                    Assert.Equal(savedR, f.settings.R)
                    Assert.Equal(savedReg6, ChipReg(f, 6))
                End Sub)
+        File.Delete(file)
     End Sub
 
     <Fact>

@@ -56,12 +56,11 @@ End Namespace
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
-    ''' <summary>Prints an image of a form through a PrintDocument, as PrintAction asks.</summary>
+    ''' <summary>Prints an image of a form's client area through a PrintDocument, as PrintAction asks.</summary>
     Public Class PrintForm
         Inherits Component
 
         Public Enum PrintOption
-            FullWindow
             ClientAreaOnly
         End Enum
 
@@ -76,21 +75,22 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         End Sub
 
         Public Sub Print(printForm As Form, printFormOption As PrintOption)
-            Dim area As Rectangle = If(printFormOption = PrintOption.ClientAreaOnly,
-                New Rectangle(Point.Empty, printForm.ClientSize), New Rectangle(Point.Empty, printForm.Size))
-            Using image As New Bitmap(printForm.Width, printForm.Height), doc As New PrintDocument()
-                printForm.DrawToBitmap(image, New Rectangle(Point.Empty, printForm.Size))
-                If printFormOption = PrintOption.ClientAreaOnly Then
-                    Dim origin As Point = printForm.PointToScreen(Point.Empty)
-                    area.Offset(origin.X - printForm.Left, origin.Y - printForm.Top)
-                End If
+            Using image As New Bitmap(printForm.ClientSize.Width, printForm.ClientSize.Height), doc As New PrintDocument()
+                DrawControl(printForm, image, Point.Empty)
                 doc.DocumentName = DocumentName
-                If PrinterSettings IsNot Nothing Then doc.PrinterSettings = PrinterSettings
+                If PrinterSettings IsNot Nothing Then
+                    doc.PrinterSettings = PrinterSettings
+                    doc.DefaultPageSettings = PrinterSettings.DefaultPageSettings
+                End If
                 If PrintAction = PrintAction.PrintToFile Then
                     doc.PrinterSettings.PrintToFile = True
                     doc.PrinterSettings.PrintFileName = PrintFileName
                 End If
-                AddHandler doc.PrintPage, Sub(sender, e) e.Graphics.DrawImage(image, e.MarginBounds.Location.X, e.MarginBounds.Location.Y, area, GraphicsUnit.Pixel)
+                AddHandler doc.PrintPage,
+                    Sub(sender, e)
+                        Dim fit As Single = Math.Min(1.0F, Math.Min(e.MarginBounds.Width / CSng(image.Width), e.MarginBounds.Height / CSng(image.Height)))
+                        e.Graphics.DrawImage(image, e.MarginBounds.X, e.MarginBounds.Y, image.Width * fit, image.Height * fit)
+                    End Sub
                 If PrintAction = PrintAction.PrintToPreview Then
                     Using preview As New PrintPreviewDialog()
                         preview.Document = doc
@@ -100,6 +100,15 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
                     doc.Print()
                 End If
             End Using
+        End Sub
+
+        ''' <summary>Draws the control, then its visible children from back to front, each at its place.</summary>
+        Private Shared Sub DrawControl(c As Control, image As Bitmap, at As Point)
+            c.DrawToBitmap(image, New Rectangle(at, c.Size))
+            For i As Integer = c.Controls.Count - 1 To 0 Step -1
+                Dim child As Control = c.Controls(i)
+                If child.Visible Then DrawControl(child, image, New Point(at.X + child.Left, at.Y + child.Top))
+            Next
         End Sub
     End Class
 
