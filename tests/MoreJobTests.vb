@@ -4,17 +4,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' <summary>The rest of the program's jobs, from its main window.</summary>
 Public Class MoreJobTests
 
-    Private Shared Function ChipReg(f As Form48, r As Byte) As Byte
-        f.Regs6948.AutoRead = False
-        Assert.Equal(0, f.Regs6948.readRegs(r, r, False, False))
-        Return f.Regs6948.regs(r)
-    End Function
-
-    Private Shared Sub DefaultDesign(f As Form48)
-        Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
-        UI.Press(f.SuggestButton)
-    End Sub
-
     <Fact>
     Public Sub RegistersWrittenOverTheWrapReadBack()
         Dim chip As New Global.DRARETRA.DRARETRA
@@ -68,7 +57,7 @@ Public Class MoreJobTests
     Public Sub LoopFilterDesignFillsTheComponents()
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
-                   DefaultDesign(f)
+                   UI.DefaultDesign(f)
                    f.FilterType3Button.Checked = True
                    f.settings.FiltParams(3).RzOhms = 0
                    UI.Press(f.LoopDesignButton)
@@ -147,7 +136,7 @@ Public Class MoreJobTests
     Public Sub LoopDesignCopiesToTheChipAndBack()
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
-                   DefaultDesign(f)
+                   UI.DefaultDesign(f)
                    f.Regs6948.AutoWrite = True
                    f.Regs6948.RD = 9
                    f.Regs6948.ND = 200
@@ -186,7 +175,7 @@ Public Class MoreJobTests
                    Assert.Equal(0, f.Regs6948.readRegs(14, 14, False, False))
                    Assert.Equal(CByte(2), f.Regs6948.PART)
                    f.EnableToolStripMenuItem.PerformClick()
-                   Assert.Equal(CByte(1), CByte(ChipReg(f, 14) And &HF))
+                   Assert.Equal(CByte(1), CByte(UI.ChipReg(f, 14) And &HF))
                    f.ToolStripPart483.PerformClick()
                    Assert.Equal(CByte(1), f.Regs6948.PART)
                End Sub)
@@ -196,7 +185,7 @@ Public Class MoreJobTests
     Public Sub TroubleshootChecksEachRowAndStopsAtAPowerDown()
         Dim f As Form48 = UI.Main
         UI.Run(Sub()
-                   DefaultDesign(f)
+                   UI.DefaultDesign(f)
                    f.CopyLoopToSysMenuItem.PerformClick()
                    f.TroubleshootMenuItem.PerformClick()
                    Dim d = Global.DRARETRA.My.MyProject.Forms.TroubleshootDialog

@@ -1,20 +1,6 @@
 ''' <summary>The jobs of the program, each run from its main window as the program makes it.</summary>
 Public Class JobTests
 
-    ''' <summary>The chip's register r as the board holds it now.</summary>
-    Private Shared Function ChipReg(f As Form48, r As Byte) As Byte
-        f.Regs6948.AutoRead = False
-        Assert.Equal(0, f.Regs6948.readRegs(r, r, False, False))
-        Return f.Regs6948.regs(r)
-    End Function
-
-    ''' <summary>The design of a new start, suggested and copied to the chip.</summary>
-    Private Shared Sub DefaultDesignOnChip(f As Form48)
-        Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
-        UI.Press(f.SuggestButton)
-        f.CopyLoopToSysMenuItem.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub StartFindsTheBoardAndReadsTheRegisters()
         Dim f As Form48 = UI.Main
@@ -34,11 +20,11 @@ Public Class JobTests
                    UI.Reach(f.PDOUTBox)
                    f.PDOUTBox.Checked = False
                    f.PDOUTBox.Checked = True
-                   Assert.Equal(&H10, ChipReg(f, 2) And &H10)
+                   Assert.Equal(&H10, UI.ChipReg(f, 2) And &H10)
                    f.PDOUTBox.Checked = False
-                   Assert.Equal(0, ChipReg(f, 2) And &H10)
+                   Assert.Equal(0, UI.ChipReg(f, 2) And &H10)
                    f.CPBox.SelectedIndex = 3
-                   Assert.Equal(3, ChipReg(f, 12) And 7)
+                   Assert.Equal(3, UI.ChipReg(f, 12) And 7)
                End Sub)
     End Sub
 
@@ -53,7 +39,7 @@ Public Class JobTests
                    f.TBR5.Text = ""
                    UI.Press(f.Rd05Button)
                    Assert.Equal("A5", f.TBR5.Text)
-                   Assert.Equal(&HA5, ChipReg(f, 5))
+                   Assert.Equal(&HA5, UI.ChipReg(f, 5))
                End Sub)
     End Sub
 
@@ -82,22 +68,23 @@ Public Class JobTests
     <Fact>
     Public Sub SavedSettingsLoadBackAndReachTheChip()
         Dim f As Form48 = UI.Main
-        Dim file As String = Path.GetTempFileName()
+        Dim saved As String = Path.GetTempFileName()
         UI.Run(Sub()
-                   DefaultDesignOnChip(f)
-                   f.SaveFileDialog1.FileName = file
+                   UI.DefaultDesign(f)
+                   f.CopyLoopToSysMenuItem.PerformClick()
+                   f.SaveFileDialog1.FileName = saved
                    Global.DRARETRA.settings.saveSettingsToFile(f.SaveFileDialog1, f.settings, f.Regs6948)
                    Dim savedR As UInteger = f.settings.R
                    Dim savedReg6 As Byte = f.Regs6948.regs(6)
                    f.settings.R = savedR + 1UI
                    f.Regs6948.regs(6) = CByte(savedReg6 Xor &H8)
                    f.Regs6948.writeRegs(6, 6, False, False)
-                   f.OpenFileDialog1.FileName = file
+                   f.OpenFileDialog1.FileName = saved
                    GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
                    Assert.Equal(savedR, f.settings.R)
-                   Assert.Equal(savedReg6, ChipReg(f, 6))
+                   Assert.Equal(savedReg6, UI.ChipReg(f, 6))
                End Sub)
-        File.Delete(file)
+        File.Delete(saved)
     End Sub
 
     <Fact>
