@@ -163,6 +163,26 @@ Public Class MoreJobTests
     End Sub
 
     <Fact>
+    Public Sub OptionsCopyThePlotAndSwitchRecommendationsAndAlerts()
+        Dim f As Form48 = UI.Main
+        UI.Run(Sub()
+                   UI.DefaultDesign(f)
+                   UI.Press(f.PlotButton)
+                   Clipboard.Clear()
+                   f.CopyPlotMenuItem.PerformClick()
+                   Assert.True(Clipboard.ContainsImage())
+                   f.RecommendBWToolStripMenuItem.PerformClick()
+                   f.EnableAlertsToolStripMenuItem.PerformClick()
+                   Assert.False(f.settings.RecBW)
+                   Assert.False(f.settings.EnAlerts)
+                   Assert.Equal("NA", f.BWNoiseDsgnBox.Text)
+                   f.RecommendBWToolStripMenuItem.PerformClick()
+                   f.EnableAlertsToolStripMenuItem.PerformClick()
+                   Assert.True(f.settings.RecBW And f.settings.EnAlerts)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PartChangesOnlyWithCommunicationDisabled()
         Dim f As Form48 = UI.Main
         UI.Run(Sub()

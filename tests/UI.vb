@@ -89,6 +89,19 @@ Friend NotInheritable Class UI
         b.PerformClick()
     End Sub
 
+    ''' <summary>The chip's register r as the board holds it now.</summary>
+    Friend Shared Function ChipReg(f As Form48, r As Byte) As Byte
+        f.Regs6948.AutoRead = False
+        Assert.Equal(0, f.Regs6948.readRegs(r, r, False, False))
+        Return f.Regs6948.regs(r)
+    End Function
+
+    ''' <summary>The design of a new start, as Suggest makes it.</summary>
+    Friend Shared Sub DefaultDesign(f As Form48)
+        Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
+        Press(f.SuggestButton)
+    End Sub
+
     ''' <summary>Messages shown while work ran.</summary>
     Friend Shared Function Said(work As Action) As List(Of String)
         Dim before As Integer = Messages.Count
