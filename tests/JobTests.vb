@@ -25,6 +25,10 @@ Public Class JobTests
                    Assert.Equal(0, UI.ChipReg(f, 2) And &H10)
                    f.CPBox.SelectedIndex = 3
                    Assert.Equal(3, UI.ChipReg(f, 12) And 7)
+                   f.StatBox.Text = ""
+                   UI.Press(f.RefreshStatButton)
+                   Assert.Equal("Status Updated...", f.ToolStripStatusText.Text)
+                   Assert.Equal("1", f.StatBox.Text)
                End Sub)
     End Sub
 
@@ -40,6 +44,11 @@ Public Class JobTests
                    UI.Press(f.Rd05Button)
                    Assert.Equal("A5", f.TBR5.Text)
                    Assert.Equal(&HA5, UI.ChipReg(f, 5))
+                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BB052, {EventArgs.Empty})
+                   Assert.Equal(&HA1, UI.ChipReg(f, 5))
+                   f.PartBox.Text = ""
+                   UI.Press(f.Rd0EButton)
+                   Assert.Equal("DRARETRA-1", f.PartBox.Text)
                End Sub)
     End Sub
 

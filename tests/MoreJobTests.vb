@@ -198,6 +198,10 @@ Public Class MoreJobTests
                    Assert.Equal(CByte(1), CByte(UI.ChipReg(f, 14) And &HF))
                    f.ToolStripPart483.PerformClick()
                    Assert.Equal(CByte(1), f.Regs6948.PART)
+                   f.DC590MenuItem0.PerformClick()
+                   Assert.True(f.DC590MenuItem0.Checked)
+                   Assert.Contains("OBDEREN6947", f.DC590MenuItem0.Text)
+                   Assert.False(f.DC590MenuItem1.Visible)
                End Sub)
     End Sub
 
