@@ -13,7 +13,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum AxisEnabled
         Auto
-        [True]
         [False]
     End Enum
 
@@ -39,7 +38,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum SeriesChartType
-        Point
         Line
     End Enum
 
