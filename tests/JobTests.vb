@@ -44,7 +44,7 @@ Public Class JobTests
                    UI.Press(f.Rd05Button)
                    Assert.Equal("A5", f.TBR5.Text)
                    Assert.Equal(&HA5, UI.ChipReg(f, 5))
-                   GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BB052, {EventArgs.Empty})
+                   UI.Raise(f.BB052, "OnClick", EventArgs.Empty)
                    Assert.Equal(&HA1, UI.ChipReg(f, 5))
                    f.PartBox.Text = ""
                    UI.Press(f.Rd0EButton)
@@ -89,7 +89,7 @@ Public Class JobTests
                    f.Regs6948.regs(6) = CByte(savedReg6 Xor &H8)
                    f.Regs6948.writeRegs(6, 6, False, False)
                    f.OpenFileDialog1.FileName = saved
-                   GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.OpenFileDialog1, {New ComponentModel.CancelEventArgs()})
+                   UI.Raise(f.OpenFileDialog1, "OnFileOk", New ComponentModel.CancelEventArgs())
                    Assert.Equal(savedR, f.settings.R)
                    Assert.Equal(savedReg6, UI.ChipReg(f, 6))
                End Sub)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms.DataVisualization.Charting
 
 ''' <summary>The rest of the program's jobs, from its main window.</summary>
@@ -46,7 +45,7 @@ Public Class MoreJobTests
                        If chart.HitTest(chart.Width \ 3, y).ChartElementType = ChartElementType.DataPoint Then hit = New Point(chart.Width \ 3, y) : Exit For
                    Next
                    Assert.NotEqual(Point.Empty, hit)
-                   GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, hit.X, hit.Y, 0)})
+                   UI.Raise(chart, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, hit.X, hit.Y, 0))
                    Dim note = CType(chart.Annotations("pointText"), TextAnnotation)
                    Assert.True(note.Visible)
                    Assert.Matches("^\(.+, .+\)$", note.Text)

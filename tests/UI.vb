@@ -89,6 +89,11 @@ Friend NotInheritable Class UI
         b.PerformClick()
     End Sub
 
+    ''' <summary>Raises an event the way the control itself does, through its protected On... method.</summary>
+    Friend Shared Sub Raise(target As Object, onEvent As String, e As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     ''' <summary>The chip's register r as the board holds it now.</summary>
     Friend Shared Function ChipReg(f As Form48, r As Byte) As Byte
         f.Regs6948.AutoRead = False
