@@ -436,9 +436,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             g.DrawString(y.Title, y.TitleFont, Brushes.Black, 0, 0)
             g.Restore(state)
             If Legends.Count > 0 AndAlso Legends(0).Enabled Then
-                Dim ly As Single = plot.Top
+                Dim entries As New List(Of Series)
                 For Each s As Series In Series
-                    If Not s.IsVisibleInLegend Or s.Points.Count = 0 Then Continue For
+                    If s.IsVisibleInLegend And s.Points.Count > 0 Then entries.Add(s)
+                Next
+                ' Along the plot's right side, as the legend's Alignment says.
+                Dim ly As Single = plot.Top
+                If Legends(0).Alignment = StringAlignment.Center Then ly = plot.Top + (plot.Height - entries.Count * 14) / 2
+                If Legends(0).Alignment = StringAlignment.Far Then ly = plot.Bottom - entries.Count * 14
+                For Each s As Series In entries
                     Using b As New SolidBrush(s.Color)
                         g.FillRectangle(b, plot.Right + 8, ly + 4, 12, 4)
                     End Using
