@@ -560,7 +560,7 @@ Public Class DRARETRA
                 retVal = DC590.read590(fHandle, sendString, recString, numBytesR, 2)
 
                 '* close the com port
-                retVal = DC590.close590(fHandle)
+                retVal = retVal Or DC590.close590(fHandle)
 
                 ' A received count other than the 38 requested is treated as a failure. In that
                 ' case pSDMBytes and the fields keep their previous values.
@@ -951,7 +951,7 @@ Public Class DRARETRA
         retVal = DC590.read590(fileHandle, sendString, recString, numBytesR, 1)
 
         '* close the com port
-        retVal = DC590.close590(fileHandle)
+        retVal = retVal Or DC590.close590(fileHandle)
 
         '* either control the number of bytes read or the funcion failed so return an error
         If Not (retVal = 0 And numBytesR = numBytesW) Then
