@@ -14,7 +14,7 @@ Partial Public Class Form48
         labelStr = ""
         'Set up fonts
         regularFont = New Font(FpfdCalcBox.Font, FontStyle.Regular)
-        boldFont = New Font(FpfdCalcBox.Font, FontStyle.Regular)
+        boldFont = New Font(FpfdCalcBox.Font, FontStyle.Bold)
         ' Must be paired with ResumeLayout at the end. An exception in between leaves layout
         ' suspended.
         Me.SuspendLayout() 'Stop control painting while the text boxes are changed
