@@ -107,17 +107,17 @@ Partial Public Class Form48
                     If Olist.Count = 0 Then
                         Olist.Add(O)
                     End If
-                    ' A candidate is accepted only if its step error is no larger and its R is
-                    ' strictly smaller than the previous pick. If none qualifies, R stays at Rmax
-                    ' and is not flagged as a failure.
-                    Rold = Int(My.Resources.Rmax)
+                    ' A candidate is accepted if its step error is smaller than the previous pick,
+                    ' or equal with a smaller R. If none qualifies, R stays 0 and is flagged as a
+                    ' failure.
+                    Rold = 0
                     FerrMin = 1000000000.0
 
                     For Each oTemp As Byte In Olist
                         ' Passing 0 as the PFD makes findR search the factors of this O for the
                         ' smallest step error.
                         R = findR(.FrefMHz, 0, .FstepMHz, FstepErr, oTemp)
-                        If FstepErr <= FerrMin And R > 0 And R < Rold Then
+                        If R > 0 And (FstepErr < FerrMin Or (FstepErr = FerrMin And R < Rold)) Then
                             FerrMin = FstepErr
                             O = oTemp
                             Rold = R
@@ -552,6 +552,7 @@ Partial Public Class Form48
         ' The stream is left open because a Bitmap built from a stream needs that stream for as
         ' long as the bitmap lives.
         plotChart1.SaveImage(ChartStream, ImageFormat.Bmp)
+        ChartStream.Position = 0
         chart1bmp = New Bitmap(ChartStream)
         Clipboard.Clear()
         Clipboard.SetImage(chart1bmp)
