@@ -353,7 +353,7 @@ Partial Public Class Form48
         Dim units As String = ""
         Dim factor As Decimal
         Dim normalFont As New Font(RefTextBox.Font, FontStyle.Regular)
-        Dim boldFont As New Font(RefTextBox.Font, FontStyle.Regular)
+        Dim boldFont As New Font(RefTextBox.Font, FontStyle.Bold)
 
         Dim FrefMHz As Decimal = parseDec(Trim(RefTextBox.Text))
         Dim VCOMHz As Decimal
