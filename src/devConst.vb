@@ -52,7 +52,7 @@ Public Class devConst
 
         ' This returns the first divider that is at least Fpfd/target. For example, 40 MHz
         ' with part 1 gives a target of 40, so "48" at index 5 is chosen.
-        For idx = 0 To BDList.Length - 1
+        For idx = 0 To BDList.Length - 2
             If CInt(BDList(idx)) >= Ntarg Then
                 Return idx
             End If
