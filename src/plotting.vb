@@ -509,10 +509,9 @@ Public Module plotting
 
 
         ''' <summary>
-        ''' Nval is Integer, so a fractional N + Nfrac from genPLLFuncs is rounded to the nearest
-        ''' whole number (ties to even) before 1/N is formed.
+        ''' Nval is Double, so a fractional N + Nfrac from genPLLFuncs keeps its fraction in 1/N.
         ''' </summary>
-        Public Sub genNdivComplex(ByRef Nx As complex, ByVal Nval As Integer)
+        Public Sub genNdivComplex(ByRef Nx As complex, ByVal Nval As Double)
             'Returns 1/N
             Nx.put(1 / Nval, 0)
         End Sub
@@ -577,8 +576,8 @@ Public Module plotting
                     freq = .xVals(nx)
                     A1times2 = A1.eval(freq)                        '  eval LF1*LF2 functional transfer block at frequency = s = j*2*pi*f...
                     A1times2.multiply(AvcoGain)                     '  APPLY Kvco & Open Loop ...
-                    ' plotData needs two series: 0 in dB and 1 in degrees, the latter limited to
-                    ' -90..+90 by complex.Degrees.
+                    ' plotData needs two series: 0 in dB and 1 in degrees, the latter in
+                    ' -180..+180 from complex.Degrees.
                     .yVals(0)(nx) = dB20(A1times2.Mag)              'open Loop response to map out desired OL dB magnitude gain
                     .yVals(1)(nx) = A1times2.Degrees                'open Loop Response =  Bx * = A1 * Kvco gain  * A2
                 Next
@@ -892,7 +891,7 @@ Public Module plotting
             End Get
         End Property
         ''' <summary>
-        ''' The angle folds the same way, into -90..+90 degrees; 57.2958 is 180/pi. Re = 0 divides
+        ''' The angle keeps its quadrant, -180..+180 degrees; 57.2958 is 180/pi. Re = 0 divides
         ''' Im by 1e20 instead, and 0 + 0j returns 0.
         ''' </summary>
         Public ReadOnly Property Degrees() As Double
@@ -904,7 +903,7 @@ Public Module plotting
                         Return 57.29577951308232 * Math.Atan(pImag / 1.0E+20)
                     End If
                 Else
-                    Return 57.29577951308232 * Math.Atan(pImag / pReal)
+                    Return 57.29577951308232 * Math.Atan2(pImag, pReal)
 
                 End If
             End Get
@@ -961,14 +960,15 @@ Public Module plotting
         End Sub
 
         ''' <summary>
-        ''' The argument is inverted in place and stays inverted, so a caller that reuses it
-        ''' afterwards holds 1/value. The result is product over sum: 100 in parallel with 100 gives
-        ''' 50.
+        ''' The argument is left as it is, so a caller may reuse it afterwards. The result is
+        ''' product over sum: 100 in parallel with 100 gives 50.
         ''' </summary>
         Public Sub parallel(ByVal value As complex)
-            value.invert()
+            Dim inverse As New complex
+            inverse.copy(value)
+            inverse.invert()
             invert()
-            add(value)
+            add(inverse)
             invert()
         End Sub
 
@@ -1485,8 +1485,8 @@ Public Module plotting
                 Return pFs
             End Get
             Set(ByVal value As Double)
-                ' Values at or below zero are ignored and the old Fs is kept.
-                If value > 0 Then pFs = value
+                ' Zero is ignored and the old Fs is kept; a negative value marks the function unused.
+                If value <> 0 Then pFs = value
             End Set
         End Property
         ''' <summary>
