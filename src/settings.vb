@@ -204,7 +204,7 @@ Public Module settings
         If form.FileName <> "" Then
             newData.numPoints = maxPoints
             newData.numSeries = 1
-            Dim Reader As Microsoft.VisualBasic.FileIO.TextFieldParser
+            Dim Reader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
             Try
                 Reader = New Microsoft.VisualBasic.FileIO.TextFieldParser(form.FileName)
                 With Reader
@@ -239,8 +239,9 @@ Public Module settings
 
             Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                 MsgBox("Unable to read line " & ex.Message & ControlChars.CrLf & "Exiting ...")
+                loadNoiseData = True
             Finally
-                '' do nothing
+                If Reader IsNot Nothing Then Reader.Close()
             End Try
         Else
             loadNoiseData = True
@@ -285,7 +286,7 @@ Public Module settings
 
         Next
 
-        If point > 1 Then     ' if there is more than 1 point, check that they are added in increasing order
+        If point > 0 Then     ' if there is more than 1 point, check that they are added in increasing order
             If pData.xVals(point) < pData.xVals(point - 1) Then
                 MsgBox("X-value not in increasing order at point " & Format(point) & ControlChars.CrLf & "Exiting ...")
                 parseNoiseLine = True
@@ -336,6 +337,7 @@ Public Module settings
 
             Catch ex As ArgumentException
                 MsgBox("Unable to write, " & ex.Message & ControlChars.CrLf & "Exiting ...")
+                saveNoiseData = True
 
             Finally
                 If writer IsNot Nothing Then writer.Close()
