@@ -70,7 +70,13 @@ Public Class JobTests
                        Assert.Equal(.N, CUInt(Val(f.NDsgnBox.Text)))
                        Assert.Equal(.NUM, CUInt(Val(f.NUMDsgnBox.Text)))
                        Assert.Equal(.O, CByte(Val(f.ODsgnBox.Text)))
+                       .INTN = 1
+                       .INTN_Lock = True
+                       .FstepMHz = 0.1
+                       .R = 7
                    End With
+                   UI.Press(f.SuggestButton)
+                   Assert.Equal(7UI, f.settings.R)
                End Sub)
     End Sub
 

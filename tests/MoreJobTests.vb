@@ -40,6 +40,7 @@ Public Class MoreJobTests
                    f.OpenLoopButton.Checked = True
                    UI.Press(f.PlotButton)
                    Dim chart As Chart = f.plotChart1
+                   Assert.InRange(chart.Series(1).Points(0).YValues(0), -180.0, -170.0)
                    Dim hit As Point = Point.Empty
                    For y As Integer = 0 To chart.Height - 1
                        If chart.HitTest(chart.Width \ 3, y).ChartElementType = ChartElementType.DataPoint Then hit = New Point(chart.Width \ 3, y) : Exit For
@@ -82,6 +83,9 @@ Public Class MoreJobTests
         Dim good As String = Path.GetTempFileName(), bad As String = Path.GetTempFileName()
         File.WriteAllText(good, "# offset (Hz), noise (dBc/Hz)" & vbLf & "100, -100" & vbLf & "1000 -110" & vbLf & "10000" & vbTab & "-120" & vbLf & "100000, -130" & vbLf)
         File.WriteAllText(bad, "100, -90" & vbLf & "1000, -95" & vbLf & "500, -99" & vbLf)
+        Dim early As String = Path.GetTempFileName(), broken As String = Path.GetTempFileName()
+        File.WriteAllText(early, "1000, -90" & vbLf & "100, -95" & vbLf)
+        File.WriteAllText(broken, "100, -90" & vbLf & "1000, ""-95" & vbLf)
         UI.Run(Sub()
                    Global.DRARETRA.settings.initVarSettings(f.settings, f.dC)
                    f.OpenFileDialog2.FileName = good
@@ -99,10 +103,18 @@ Public Class MoreJobTests
                                f.OpenFileDialog2.FileName = bad
                                Assert.True(Global.DRARETRA.settings.loadNoiseData(f.OpenFileDialog2, f.settings, 0))
                                Assert.Equal(-100, f.settings.RefNoise.yVals(0)(0))
+                               f.OpenFileDialog2.FileName = early
+                               Assert.True(Global.DRARETRA.settings.loadNoiseData(f.OpenFileDialog2, f.settings, 0))
+                               f.OpenFileDialog2.FileName = broken
+                               Assert.True(Global.DRARETRA.settings.loadNoiseData(f.OpenFileDialog2, f.settings, 0))
                            End Sub)
         Assert.Contains("X-value not in increasing order at point 2" & vbCrLf & "Exiting ...", said)
+        Assert.Contains("X-value not in increasing order at point 1" & vbCrLf & "Exiting ...", said)
+        Assert.Contains(said, Function(m) m.StartsWith("Unable to read line"))
         File.Delete(good)
         File.Delete(bad)
+        File.Delete(early)
+        File.Delete(broken)
     End Sub
 
     <Fact>

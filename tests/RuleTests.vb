@@ -48,6 +48,9 @@ Public Class RuleTests
         Assert.Equal(25D / 262144D, s.CalcFstepMHz)
         Assert.Equal(50 / 64, s.CalcFcalMHz, 9)
         Assert.Equal(0.5 * 25 / 262144, s.CalcFstepErrMHz, 12)
+        Dim Nx As New complex, PFDx As New complex
+        Call New plotFuncs().genPLLFuncs(Nx, PFDx, s)
+        Assert.Equal(1 / 49.25, Nx.Re, 12)
         s.FstepMHz = 25D / 262144D * 3
         Assert.Equal(0.0, s.CalcFstepErrMHz)
         Assert.Equal(3.0, CDbl(s.CalcNUMStep), 9)
@@ -161,6 +164,7 @@ Public Class RuleTests
         r2.put(100, 0)
         r1.parallel(r2)
         Assert.Equal(50.0, r1.Re, 12)
+        Assert.Equal(100.0, r2.Re, 12)
         Dim zero As New complex
         a.divide(zero)
         Assert.Equal(1.0E+28, a.Re)
