@@ -215,7 +215,6 @@ Public Module settings
                     While .EndOfData = False
                         If i > maxPoints - 2 Then
                             MsgBox("Number of points exceeds " & maxPoints & "." & ControlChars.CrLf & "Import terminated.")
-                            .Close()
                             Exit While
                         End If
                         entries = Reader.ReadFields()
