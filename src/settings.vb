@@ -401,8 +401,22 @@ Public Module settings
         End If
     End Function
 
+    ''' <summary>
+    ''' Lets a settings file name only the types that a settingsClass holds. Any other type stops
+    ''' the load before an object of it is made.
+    ''' </summary>
+    Private Class settingsFileBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each t As Type In New Type() {GetType(settingsClass), GetType(oscSettings), GetType(filtSettings), GetType(plotting.plotData)}
+                If t.FullName = typeName Then Return t
+            Next
+            Throw New System.Runtime.Serialization.SerializationException("Not a settings type: " & typeName)
+        End Function
+    End Class
+
     Public Sub loadSettingsFromFile(ByRef form As OpenFileDialog, ByRef settings As settingsClass, ByRef regs6948 As DRARETRA)
-        Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Dim formatter As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New settingsFileBinder}
         Dim loadFile As System.IO.FileStream = Nothing
         Dim loopVar As Short
         Dim msgLines As Integer

@@ -98,9 +98,29 @@ Public Class JobTests
                    UI.Raise(f.OpenFileDialog1, "OnFileOk", New ComponentModel.CancelEventArgs())
                    Assert.Equal(savedR, f.settings.R)
                    Assert.Equal(savedReg6, UI.ChipReg(f, 6))
+                   Using other As New FileStream(saved, FileMode.Create)
+                       Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                       formatter.Serialize(other, New OtherProgramsRecord)
+                   End Using
+                   OtherProgramsRecord.Made = False
+                   Dim shown As Integer = UI.Messages.Count
+                   UI.Raise(f.OpenFileDialog1, "OnFileOk", New ComponentModel.CancelEventArgs())
+                   Assert.False(OtherProgramsRecord.Made)
+                   Assert.Contains("Unable to open file for reading...", UI.Messages.Skip(shown))
+                   Assert.Equal(savedR, f.settings.R)
                End Sub)
         File.Delete(saved)
     End Sub
+
+    ''' <summary>A file of another program's own type, whose code must not run when it is loaded.</summary>
+    <Serializable>
+    Public Class OtherProgramsRecord
+        Public Shared Made As Boolean
+        <Runtime.Serialization.OnDeserialized>
+        Private Sub Loaded(context As Runtime.Serialization.StreamingContext)
+            Made = True
+        End Sub
+    End Class
 
     <Fact>
     Public Sub TotalNoisePlotFillsTheChartWithinItsAxis()
